@@ -38,8 +38,8 @@ Public Class Form1
 
         With grid1
             .SelectionMode = DataGridViewSelectionMode.FullRowSelect
-            .RowCount = 1
             .ColumnCount = 6
+            .RowCount = 1
 
             .Columns(0).HeaderText = "Student Name"
             .Columns(1).HeaderText = "Student City"
