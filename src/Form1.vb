@@ -140,6 +140,8 @@ Public Class Form1
             i = i + 1
 
         End While
+        dr.Close()
+        Com.Dispose()
 
     End Sub
 
