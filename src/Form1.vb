@@ -158,7 +158,7 @@ Public Class Form1
             value = grid1.SelectedRows(0).Cells(0).Value
 
         Catch ex As Exception
-            MsgBox("Please Select Student from list", 16, "PelraTor")
+            MsgBox("Please Select Student from list", MsgBoxStyle.Critical, "PelraTor")
             Exit Sub
         End Try
 
@@ -182,14 +182,14 @@ Public Class Form1
             value = grid1.SelectedRows(0).Cells(0).Value
 
         Catch ex As Exception
-            MsgBox("Please Double click on Student to edit", 16, "PelraTor")
+            MsgBox("Please Double click on Student to edit", MsgBoxStyle.Critical, "PelraTor")
             Exit Sub
         End Try
 
         ' txt_id stays empty until a row is double-clicked, and it is cleared when the blank
         ' trailing row is loaded.
         If txt_id.Text = "" Then
-            MsgBox("Please Double click on Student to edit and load data to boxes", 16, "PelraTor")
+            MsgBox("Please Double click on Student to edit and load data to boxes", MsgBoxStyle.Critical, "PelraTor")
         Else
             conn()
 
@@ -218,19 +218,17 @@ Public Class Form1
             ' Delete uses the id of the selected row, not txt_id.
             stud_nm = grid1.SelectedRows(0).Cells(5).Value
         Catch ex As Exception
-            MsgBox("Please select Student to Delete", 16, "PelraTor")
+            MsgBox("Please select Student to Delete", MsgBoxStyle.Critical, "PelraTor")
             Exit Sub
         End Try
         ' Selecting the blank trailing row gives a Nothing id, which VB converts to 0, so this
         ' check stops a delete there.
         If stud_nm = 0 Then
 
-            MsgBox("Please select Student to Delete", 16, "PelraTor")
+            MsgBox("Please select Student to Delete", MsgBoxStyle.Critical, "PelraTor")
         Else
-            msg = MsgBox("Are you sure want to Delete " & grid1.SelectedRows(0).Cells(0).Value & "?", 36)
-            ' 6 is the Yes answer of the Yes/No prompt; 36 is the question icon plus Yes/No
-            ' buttons.
-            If msg = 6 Then
+            msg = MsgBox("Are you sure want to Delete " & grid1.SelectedRows(0).Cells(0).Value & "?", MsgBoxStyle.Question Or MsgBoxStyle.YesNo)
+            If msg = MsgBoxResult.Yes Then
                 conn()
 
                 Dim Com As New SQLiteCommand
