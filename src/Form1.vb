@@ -211,19 +211,19 @@ Public Class Form1
     End Sub
 
     Private Sub Button4_Click(sender As Object, e As EventArgs) Handles Button4.Click 'Delete
-        Dim stud_nm As Integer
+        Dim stud_id As Integer
         Dim msg As Integer
 
         Try
             ' Delete uses the id of the selected row, not txt_id.
-            stud_nm = grid1.SelectedRows(0).Cells(5).Value
+            stud_id = grid1.SelectedRows(0).Cells(5).Value
         Catch ex As Exception
             MsgBox("Please select Student to Delete", MsgBoxStyle.Critical, "PelraTor")
             Exit Sub
         End Try
         ' Selecting the blank trailing row gives a Nothing id, which VB converts to 0, so this
         ' check stops a delete there.
-        If stud_nm = 0 Then
+        If stud_id = 0 Then
 
             MsgBox("Please select Student to Delete", MsgBoxStyle.Critical, "PelraTor")
         Else
@@ -234,7 +234,7 @@ Public Class Form1
                 Dim Com As New SQLiteCommand
 
                 Com.Connection = SQLConn
-                Com.CommandText = "delete from stud where id='" & stud_nm & "'"
+                Com.CommandText = "delete from stud where id='" & stud_id & "'"
                 Com.ExecuteNonQuery()
 
                 MsgBox("Data Deleted Successfully")
