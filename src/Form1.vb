@@ -16,15 +16,12 @@ Public Class Form1
         start_path = Application.StartupPath
         ' The database file is test.db beside the executable.
         con_str = "Data Source= " & start_path & "\test.db;Version=3"
-        start_path = Application.StartupPath
-        con_str = "Data Source= " & start_path & "\test.db;Version=3"
-        Dim connstring As String = con_str
         ' ConnectionString can only be changed while the connection is closed, and every action
         ' calls conn() again.
         If SQLConn.State = ConnectionState.Open Then
             SQLConn.Close()
         End If
-        SQLConn.ConnectionString = connstring
+        SQLConn.ConnectionString = con_str
         SQLConn.Open()
 
 
@@ -127,7 +124,7 @@ Public Class Form1
 
             ' RowCount starts at 1 and grows before each fill, so one unfilled row always stays
             ' below the records; for example, 3 records leave RowCount at 4.
-            grid1.RowCount = Val(grid1.RowCount) + 1
+            grid1.RowCount = grid1.RowCount + 1
             ' Cells are filled by position from "select *", so the stud table's column order must
             ' be name, city, phone, course, remark, id.
             grid1.Rows(i).Cells(0).Value = dr(0).ToString
